@@ -115,7 +115,7 @@ Public Class clsSerial
     ''' Default property, so an instance indexed by a mode reads or writes the data length. Example:
     ''' stored _8 (1) reads as 8 in Device or PC mode, and writing 7 there stores 0.
     ''' </summary>
-    Default Property DataLeng(ByVal Mode As enmMode) As Short
+    Default Property DataBit(ByVal Mode As enmMode) As Short
         Get
             Select Case Mode
                 Case enmMode.Direct

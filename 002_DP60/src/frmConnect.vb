@@ -130,6 +130,31 @@ Public Class frmConnect
         End Try
     End Function
 
+    Function SaveFrmControl() As Boolean
+        Try
+            With frmMain.SerialUse
+                .Port = Me.cmbComm.Text
+                If radUser.Checked Then
+                    .ConnectionMode = clsSerial.enmConnectionMode.User
+                    .Station = Me.cmbSetStation.SelectedIndex
+                    .Baud(clsSerial.enmMode.Display) = Me.cmbSetBaudRate.SelectedIndex
+                    .DataBit(clsSerial.enmMode.Display) = Me.cmbSetDataBit.SelectedIndex
+                    .Parity = Me.cmbSetParity.SelectedIndex
+                    .StopBit(clsSerial.enmMode.Display) = Me.cmbSetStopBit.SelectedIndex
+                Else
+                    .ConnectionMode = clsSerial.enmConnectionMode.Default_
+                End If
+            End With
+
+            SaveFrmControl = True
+
+        Catch ex As Exception
+
+            MessageBox.Show("Error! Func SaveFrmControl : " & ex.Message, "Error! - " & frmMain.ProgramName)
+            SaveFrmControl = False
+        End Try
+    End Function
+
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
         Me.Cursor = Cursors.WaitCursor
         ' This blocks a second click while saving runs.

@@ -545,6 +545,35 @@ TheEnd:
         End Try
     End Sub
 
+    Private Function ReadModuleConfig() As Boolean
+        Dim strStr As String
+
+        Try
+            ' Eight registers from address 0014, in WriteModule's order: station, baud, data bits,
+            ' parity, stop bits, intensity, hold mode, RTU timeout.
+            strStr = SendCommand(enmCommandType.Read, "00140008", 3000)
+            If strStr = "" Then Return False
+
+            With data.Serial
+                .Station = HexSubShort(strStr, 0)
+                .Baud(clsSerial.enmMode.Device) = HexSubShort(strStr, 1)
+                .DataBit(clsSerial.enmMode.Device) = HexSubShort(strStr, 2)
+                .Parity = HexSubShort(strStr, 3)
+                .StopBit(clsSerial.enmMode.Device) = HexSubShort(strStr, 4)
+            End With
+            With data
+                .Inten = HexSubShort(strStr, 5)
+                .HoldMode = HexSubShort(strStr, 6)
+                .RTUtout = HexSubShort(strStr, 7)
+            End With
+
+            Return True
+        Catch ex As Exception
+            ShowTssl("Error! Func ReadModuleConfig : " & ex.Message)
+            Return False
+        End Try
+    End Function
+
     Public Function RefreshControl() As Boolean
         Try
             With data.Serial
@@ -605,6 +634,43 @@ TheEnd:
         tspb1.Visible = False
         tspb1.Value = 0
     End Sub
+    Private Sub tsbWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Cursor = Cursors.WaitCursor
+        tsbWrite.Enabled = False
+        Try
+            With data.Serial
+                .Station = Me.cmbSetStation.SelectedIndex
+                .Baud(clsSerial.enmMode.Display) = Me.cmbSetBaudRate.SelectedIndex
+                .DataBit(clsSerial.enmMode.Display) = Me.cmbSetDataBit.SelectedIndex
+                .Parity = Me.cmbSetParity.SelectedIndex
+                .StopBit(clsSerial.enmMode.Display) = Me.cmbSetStopBit.SelectedIndex
+            End With
+            With data
+                .Inten = Convert.ToInt16(Me.nudInten.Value)
+                .RTUtout = Convert.ToInt16(Me.nudRTUtout.Value)
+                If Me.radEnHd.Checked Then
+                    .HoldMode = 1
+                Else
+                    .HoldMode = 0
+                End If
+            End With
+
+            If WriteModule() Then
+                ' The module reboots with the new configuration; the progress bar shows the wait.
+                Delay(tmrDelayConnect.Interval, True)
+                ShowTssl("Successfully. Write Config Module.")
+            Else
+                MessageBox.Show("Not Successfully. Write Config Module", "Write Config Module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ShowTssl("Not Successfully. Write Config Module")
+            End If
+        Catch ex As Exception
+            ShowTssl("Error! Sub tsbWrite_Click : " & ex.Message)
+        Finally
+            tsbWrite.Enabled = True
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+
     Private Function WriteModule() As Boolean
         Dim strStr As String, r As Byte
 
