@@ -129,6 +129,15 @@ Public Class DeviceTests
         Assert.Contains("<< :010300140008E0", frm.txtRead.Text)
         Assert.Contains(">> :01031000010006000800000001000700010014C0", frm.txtRead.Text)
         frm.TabControl1.SelectedIndex = 1
+        ' A Debug frame is sent as typed, from its function code on; the designer hides Send.
+        frm.btnSend.Visible = True
+        frm.txtTMOut.Text = "300"
+        frm.txtSend.Text = "0300140001"
+        frm.btnSend.PerformClick()
+        Assert.Contains(">> :0103020001F9", frm.txtRead.Text)
+        frm.txtSend.Text = "03"
+        frm.btnSend.PerformClick()
+        Assert.Equal("Error! SendCommand : TimeOut Error", frm.ToolStripStatusLabel3.Text)
         frm.btnClear.PerformClick()
         Assert.Equal("", frm.txtRead.Text)
     End Sub

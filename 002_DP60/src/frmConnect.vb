@@ -64,6 +64,7 @@ Public Class frmConnect
                 cmbComm.Items.Add(oRegKey.GetValue(oaSubKeyName).ToString.Replace("COM", ""))
             End If
         Next
+        oRegKey.Close()
 
     End Sub
 

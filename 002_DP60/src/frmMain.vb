@@ -390,8 +390,8 @@ TheEndOpen:
         strID = ""
         strStation = Hex(intStation).PadLeft(2, "0")
         ' The register count is read as four decimal digits at positions 4 to 7 of strOut. For
-        ' example, "00140008" gives 8.
-        ushrCnt = UShort.Parse(strOut.Substring(4, 4))
+        ' example, "00140008" gives 8. A Debug frame is sent as typed and has no count here.
+        If CmdType <> enmCommandType.Debug Then ushrCnt = UShort.Parse(strOut.Substring(4, 4))
 
 
         If ushrCnt > 123 Then
@@ -464,6 +464,7 @@ TheEndOpen:
                 Timer1.Enabled = False
 
                 If timeOutFlag = True AndAlso intTmOut <> 0 Then Err.Raise(5000, , "TimeOut Error") : GoTo TheEnd
+                If intTmOut = 0 Then Return ""
                 ' Drops the trailing CRLF, which is the last two characters.
                 strConfirm = strConfirm.Substring(0, strConfirm.Length - 2)
                 strRtn = String.Copy(strConfirm)
