@@ -30,7 +30,7 @@ Partial Class frmAbout
         Me.lblFax = New System.Windows.Forms.Label
         Me.lblTel = New System.Windows.Forms.Label
         Me.lblManufacture = New System.Windows.Forms.Label
-        Me.lblVerSion = New System.Windows.Forms.Label
+        Me.lblVersion = New System.Windows.Forms.Label
         Me.lblProductName = New System.Windows.Forms.Label
         Me.ptbZaldedor = New System.Windows.Forms.PictureBox
         Me.Label1 = New System.Windows.Forms.Label
@@ -133,14 +133,14 @@ Partial Class frmAbout
         Me.lblManufacture.TabIndex = 28
         Me.lblManufacture.Text = "Product by  Dalvario && Talsanix Co., Ltd."
         '
-        'lblVerSion
+        'lblVersion
         '
-        Me.lblVerSion.AutoSize = True
-        Me.lblVerSion.Location = New System.Drawing.Point(101, 104)
-        Me.lblVerSion.Name = "lblVerSion"
-        Me.lblVerSion.Size = New System.Drawing.Size(190, 13)
-        Me.lblVerSion.TabIndex = 27
-        Me.lblVerSion.Text = "Software Version : 2.0   ( 09/12/2010 )"
+        Me.lblVersion.AutoSize = True
+        Me.lblVersion.Location = New System.Drawing.Point(101, 104)
+        Me.lblVersion.Name = "lblVersion"
+        Me.lblVersion.Size = New System.Drawing.Size(190, 13)
+        Me.lblVersion.TabIndex = 27
+        Me.lblVersion.Text = "Software Version : 2.0   ( 09/12/2010 )"
         '
         'lblProductName
         '
@@ -188,7 +188,7 @@ Partial Class frmAbout
         Me.Controls.Add(Me.lblFax)
         Me.Controls.Add(Me.lblTel)
         Me.Controls.Add(Me.lblManufacture)
-        Me.Controls.Add(Me.lblVerSion)
+        Me.Controls.Add(Me.lblVersion)
         Me.Controls.Add(Me.lblProductName)
         Me.Controls.Add(Me.ptbZaldedor)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -212,7 +212,7 @@ Partial Class frmAbout
     Friend WithEvents lblFax As System.Windows.Forms.Label
     Friend WithEvents lblTel As System.Windows.Forms.Label
     Friend WithEvents lblManufacture As System.Windows.Forms.Label
-    Friend WithEvents lblVerSion As System.Windows.Forms.Label
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
     Friend WithEvents lblProductName As System.Windows.Forms.Label
     Friend WithEvents ptbZaldedor As System.Windows.Forms.PictureBox
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -102,7 +102,7 @@ Partial Class frmMain
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
         Me.tsmiAbout = New System.Windows.Forms.ToolStripMenuItem
         Me.tmrClr = New System.Windows.Forms.Timer(Me.components)
-        Me.ToolStripStatusLabel2 = New System.Windows.Forms.StatusStrip
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel
         Me.tspb1 = New System.Windows.Forms.ToolStripProgressBar
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -134,7 +134,7 @@ Partial Class frmMain
         Me.TabPage2.SuspendLayout()
         Me.tspTool.SuspendLayout()
         Me.msp1.SuspendLayout()
-        Me.ToolStripStatusLabel2.SuspendLayout()
+        Me.StatusStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'pnlBase
@@ -979,14 +979,14 @@ Partial Class frmMain
         '
         Me.tmrClr.Interval = 5000
         '
-        'ToolStripStatusLabel2
+        'StatusStrip1
         '
-        Me.ToolStripStatusLabel2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel3, Me.tspb1})
-        Me.ToolStripStatusLabel2.Location = New System.Drawing.Point(0, 459)
-        Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
-        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(448, 22)
-        Me.ToolStripStatusLabel2.TabIndex = 74
-        Me.ToolStripStatusLabel2.Text = "StatusStrip1"
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel3, Me.tspb1})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 459)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(448, 22)
+        Me.StatusStrip1.TabIndex = 74
+        Me.StatusStrip1.Text = "StatusStrip1"
         '
         'ToolStripStatusLabel3
         '
@@ -1023,7 +1023,7 @@ Partial Class frmMain
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(448, 481)
-        Me.Controls.Add(Me.ToolStripStatusLabel2)
+        Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.pnlBase)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -1068,8 +1068,8 @@ Partial Class frmMain
         Me.tspTool.PerformLayout()
         Me.msp1.ResumeLayout(False)
         Me.msp1.PerformLayout()
-        Me.ToolStripStatusLabel2.ResumeLayout(False)
-        Me.ToolStripStatusLabel2.PerformLayout()
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -1146,7 +1146,7 @@ Partial Class frmMain
     Friend WithEvents tsbCon As System.Windows.Forms.ToolStripButton
     Friend WithEvents tsmiExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tmrClr As System.Windows.Forms.Timer
-    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tspb1 As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
