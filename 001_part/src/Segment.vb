@@ -216,11 +216,11 @@ Public Class Segment
                 ' Only the chosen segment changes. The other seven segments and their bits in
                 ' m_BitCode keep their state. The bit weight is 2 to the segment number, so G = 6
                 ' gives 64.
-                Me.m_BitCode = Me.m_BitCode Or Math.Pow(2, CByte(SegmentOrder))
-                m_degShowSegs(CByte(SegmentOrder))(True)
+                Me.m_BitCode = Me.m_BitCode Or Math.Pow(2, SegmentOrder)
+                m_degShowSegs(SegmentOrder)(True)
             ElseIf value = False Then
-                Me.m_BitCode = Me.m_BitCode And Not Math.Pow(2, CByte(SegmentOrder))
-                m_degShowSegs(CByte(SegmentOrder))(False)
+                Me.m_BitCode = Me.m_BitCode And Not Math.Pow(2, SegmentOrder)
+                m_degShowSegs(SegmentOrder)(False)
             End If
         End Set
     End Property

@@ -1,19 +1,17 @@
 Public Class clsFunc
     ' CheckSum Chk = 0
     Public Shared Function TestCheckSum(ByVal strInput As String) As Boolean
-        Dim iLoop As Integer
         Dim dtmp As Integer
 
-        ' Object makes the addition late-bound; the sum is still a whole number.
-        Dim Chk As Object = 0
-        Dim iLoop2, Max As Integer
+        Dim Chk As Integer = 0
+        Dim iLoop, Max As Integer
         Dim ans As String
         If (strInput.Length Mod 2 = 1) Then
             strInput = "0" & strInput
         End If
         Max = strInput.Length / 2
-        For iLoop2 = 1 To Max Step 1
-            dtmp = Convert.ToInt32(strInput.Substring((iLoop2 - 1) * 2, 2), 16)
+        For iLoop = 1 To Max Step 1
+            dtmp = Convert.ToInt32(strInput.Substring((iLoop - 1) * 2, 2), 16)
             Chk += dtmp
         Next
         ' A sum of zero has hex text "0", which has no "00" ending, so it is tested separately.
@@ -80,7 +78,7 @@ Public Class clsFunc
         ans = Convert.ToString(dtmp, 2).PadLeft(8, "0"c)
         dtmp = Convert.ToByte(ans.Substring(ans.Length - 8), 2)
 
-        Return Convert.ToString(Hex(dtmp)).PadLeft(2, "0")
+        Return Hex(dtmp).PadLeft(2, "0")
     End Function
 
     ''' <summary>

@@ -50,7 +50,6 @@ Public Class frmConnect
         Dim oaSubKeyName As String
         ' Clear all itemIn the combobox.
         cmbComm.Items.Clear()
-        Dim oaCom As New Collection
 
         ' Get Serial Port Name from Machine Registry.
         oRegKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("HARDWARE\\DEVICEMAP\\SERIALCOMM")

@@ -132,7 +132,6 @@ Public Class frmMain
         Next
 
         intCalLetter = 0
-        intCal = 0
         intCal = strTmp.Length - 1
         Do Until intCal < 0
             If strTmp(intCal) = "." Then
@@ -364,8 +363,8 @@ TheEndOpen:
         Debug = 2
     End Enum
     Public Function SendCommand(ByVal CmdType As enmCommandType, ByVal strOut As String, Optional ByVal intTmOut As Integer = -1) As String
-        Dim strCommand As String, strTmp As String, strID As String, strRtn As String, strRead As String = ""
-        Dim strConfirm As String, strStation As String, ushrCnt As UShort, i As Integer = 0
+        Dim strTmp As String, strID As String, strRtn As String, strRead As String = ""
+        Dim strConfirm As String, strStation As String, ushrCnt As UShort
         Dim intCount As Integer
         Dim intStation As Byte = 1
         If SerialUse.ConnectionMode = clsSerial.enmConnectionMode.Default_ Then
@@ -385,7 +384,6 @@ TheEndOpen:
         End If
 
         strTmp = ""
-        strCommand = vbCrLf
         strConfirm = ""
         strID = ""
         strStation = Hex(intStation).PadLeft(2, "0")
@@ -422,9 +420,9 @@ TheEndOpen:
                         strTmp += strOut
                 End Select
                 ' The checksum covers station through payload but not the leading ":". The line
-                ' ends with CRLF from strCommand.
+                ' ends with CRLF.
                 strTmp = ":" & strTmp & CheckSum(strTmp)
-                SerialPort1.Write(strTmp & strCommand)
+                SerialPort1.Write(strTmp & vbCrLf)
                 txtRead.Text &= vbCrLf & "(" & Format(Now, "HH:mm:ss") & ")  << " & strTmp
                 ' Only the status text is shortened to 100 characters. The log keeps the full
                 ' frame.
@@ -456,7 +454,7 @@ TheEndOpen:
                         Timer1.Enabled = False
                     End If
                     ' The reply is taken as complete once CRLF has arrived.
-                    If strConfirm.Contains(strCommand) Then Exit Do
+                    If strConfirm.Contains(vbCrLf) Then Exit Do
                     ' Timer1 is a form timer, so its Tick, which sets timeOutFlag, can only run
                     ' while this loop pumps messages.
                     Application.DoEvents()
@@ -467,7 +465,7 @@ TheEndOpen:
                 If intTmOut = 0 Then Return ""
                 ' Drops the trailing CRLF, which is the last two characters.
                 strConfirm = strConfirm.Substring(0, strConfirm.Length - 2)
-                strRtn = String.Copy(strConfirm)
+                strRtn = strConfirm
                 If strRtn.Contains(":") = False Then Err.Raise(5001, , "Data Incorrect")
 
                 ' Anything received before the first ":" is discarded.
@@ -583,7 +581,7 @@ TheEnd:
                 Me.cmbSetStation.SelectedIndex = .Station
                 Me.cmbSetBaudRate.SelectedIndex = .Baud(clsSerial.enmMode.Display)
                 Me.cmbSetDataBit.SelectedIndex = .DataBit(clsSerial.enmMode.Display)
-                Me.cmbSetParity.SelectedIndex = CShort(.Parity)
+                Me.cmbSetParity.SelectedIndex = .Parity
                 Me.cmbSetStopBit.SelectedIndex = .StopBit(clsSerial.enmMode.Display)
             End With
 
@@ -673,7 +671,7 @@ TheEnd:
     End Sub
 
     Private Function WriteModule() As Boolean
-        Dim strStr As String, r As Byte
+        Dim strStr As String
 
         Try
             strStr = ""
