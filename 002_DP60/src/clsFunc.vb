@@ -135,20 +135,20 @@ Public Class clsFunc
     ''' </summary>
     Public Shared Function IntToHex(ByVal val As Integer) As String
         Dim ans As String = ""
-        Dim xx As Byte()
-        xx = BitConverter.GetBytes(val)
-        For i As Integer = 0 To xx.GetUpperBound(0) Step 2
-            ans &= Hex(xx(i + 1)).PadLeft(2, "0") & Hex(xx(i)).PadLeft(2, "0")
+        Dim bytVal As Byte()
+        bytVal = BitConverter.GetBytes(val)
+        For i As Integer = 0 To bytVal.GetUpperBound(0) Step 2
+            ans &= Hex(bytVal(i + 1)).PadLeft(2, "0") & Hex(bytVal(i)).PadLeft(2, "0")
         Next
         Return ans
     End Function
 
     Public Shared Function UIntToHex(ByVal val As UInteger) As String
         Dim ans As String = ""
-        Dim xx As Byte()
-        xx = BitConverter.GetBytes(val)
-        For i As Integer = 0 To xx.GetUpperBound(0) Step 2
-            ans &= Hex(xx(i + 1)).PadLeft(2, "0") & Hex(xx(i)).PadLeft(2, "0")
+        Dim bytVal As Byte()
+        bytVal = BitConverter.GetBytes(val)
+        For i As Integer = 0 To bytVal.GetUpperBound(0) Step 2
+            ans &= Hex(bytVal(i + 1)).PadLeft(2, "0") & Hex(bytVal(i)).PadLeft(2, "0")
         Next
         Return ans
     End Function
@@ -158,10 +158,10 @@ Public Class clsFunc
     ''' </summary>
     Public Shared Function UShortToHex(ByVal val As UShort) As String
         Dim ans As String = ""
-        Dim xx As Byte()
-        xx = BitConverter.GetBytes(val)
-        For i As Integer = xx.GetUpperBound(0) To 0 Step -1
-            ans &= Hex(xx(i)).PadLeft(2, "0")
+        Dim bytVal As Byte()
+        bytVal = BitConverter.GetBytes(val)
+        For i As Integer = bytVal.GetUpperBound(0) To 0 Step -1
+            ans &= Hex(bytVal(i)).PadLeft(2, "0")
         Next
         Return ans
     End Function
@@ -180,10 +180,10 @@ Public Class clsFunc
     ''' </summary>
     Public Shared Function SngToHex(ByVal SngValue As Single) As String
         Dim ans As String = ""
-        Dim xx As Byte()
-        xx = BitConverter.GetBytes(SngValue)
-        For i As Integer = 0 To xx.GetUpperBound(0) Step 2
-            ans &= Hex(xx(i + 1)).PadLeft(2, "0") & Hex(xx(i)).PadLeft(2, "0")
+        Dim bytVal As Byte()
+        bytVal = BitConverter.GetBytes(SngValue)
+        For i As Integer = 0 To bytVal.GetUpperBound(0) Step 2
+            ans &= Hex(bytVal(i + 1)).PadLeft(2, "0") & Hex(bytVal(i)).PadLeft(2, "0")
         Next
         Return ans
     End Function
